@@ -422,6 +422,52 @@ ErrHandler:
         End Try
     End Sub
 
+    Private Sub flipColors()
+        ' Pair 1 is the settings' default, Black on White; after the last pair it starts over.
+        Dim backColors() As Color = {Color.White, Color.Black, Color.LightYellow, Color.Navy}
+        Dim foreColors() As Color = {Color.Black, Color.White, Color.DarkBlue, Color.Yellow}
+        If intColor > backColors.Length Then intColor = 1
+        txt1.BackColor = backColors(intColor - 1)
+        txt1.ForeColor = foreColors(intColor - 1)
+    End Sub
+
+    Private Sub btnSpeek_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        refreshMe()
+        vox.Speak(txt1.Text, SpeechVoiceSpeakFlags.SVSFlagsAsync)
+        cmdPause.Enabled = True
+        cmdResume.Enabled = False
+    End Sub
+
+    Private Sub cmdPause_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        vox.Pause()
+        cmdPause.Enabled = False
+        cmdResume.Enabled = True
+    End Sub
+
+    Private Sub cmdResume_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        vox.Resume()
+        cmdPause.Enabled = True
+        cmdResume.Enabled = False
+    End Sub
+
+    Private Sub cmdStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        vox.Speak("", SpeechVoiceSpeakFlags.SVSFPurgeBeforeSpeak)
+        cmdPause.Enabled = False
+        cmdResume.Enabled = False
+    End Sub
+
+    Private Sub trkSpeed_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        vox.Rate = trkSpeed.Value
+    End Sub
+
+    Private Sub trkVolume_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        vox.Volume = trkVolume.Value
+    End Sub
+
+    Private Sub cboVoxOptions_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        vox.Voice = vox.GetVoices.Item(cboVoxOptions.SelectedIndex)
+    End Sub
+
     Private Sub refreshMe()
         ' Assigning to a WithEvents field moves its event handlers to the new voice.
         vox = New SpVoice
