@@ -110,6 +110,7 @@ Public Class frmMain
                 ' file would be cut short.
                 wavVoice.WaitUntilDone(-1)
                 ssFileStream.Close()
+                wavVoice.AudioOutputStream = Nothing
                 frmWorking.Visible = False
                 Dim answer As String = MsgBox("Conversion complete, would you like to play the audio file you have just created?", vbYesNo, "Open Folder")
 
@@ -122,6 +123,8 @@ Public Class frmMain
                 End If
             End If
         Catch
+            frmWorking.Visible = False
+            If wavVoice.AudioOutputStream IsNot Nothing Then ssFileStream.Close()
             MessageBox.Show("There is some error in converting to Wav file.")
         End Try
     End Sub
@@ -230,7 +233,7 @@ Public Class frmMain
         fSize = Val(cmbFont.Text)
 
         myfont = txt1.Font
-        txt1.Font = New Font(myfont.Name, fSize, FontStyle.Regular)
+        txt1.Font = New Font(myfont.Name, fSize, myfont.Style)
         Exit Sub
 errFontChange:
 
@@ -362,6 +365,7 @@ ErrHandler:
                     Call System.Windows.Forms.Clipboard.Clear()
                 End If
             Catch ex As Exception
+                MessageBox.Show(ex.Message)
             End Try
 
         End If

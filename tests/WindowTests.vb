@@ -83,6 +83,8 @@ Public Class WindowTests
                    form.radBold.PerformClick()
                    Assert.Equal(14.0F, form.txt1.Font.Size)
                    Assert.True(form.txt1.Font.Bold)
+                   form.cmbFont.SelectedItem = 16
+                   Assert.True(form.txt1.Font.Bold)
                    form.cmbFont.Text = "big"
                End Sub)
         Dim pending = Ui.Begin(Sub() form.radReg.PerformClick())

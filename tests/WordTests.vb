@@ -39,7 +39,7 @@ Public Class WordTests
     End Sub
 
     <Fact>
-    Public Sub SaveWritesTheTextToTheChosenFileAndAnEmptyBoxIsNotSaved()
+    Public Sub SaveWritesTheTextToTheChosenFileAndReportsWhatIsNotSaved()
         Dim form = Ui.Main()
         Dim doc = IO.Path.Combine(Ui.Temp, "project.doc")
         Ui.Run(Sub() form.txt1.Text = "Words to keep.")
@@ -47,6 +47,11 @@ Public Class WordTests
         Ui.Choose("Save Project", doc)
         Ui.Finish(pending)
         Assert.Equal("Words to keep.", IO.File.ReadAllText(doc))
+        ' /proc takes no new files, not even from root.
+        pending = Ui.Begin(Sub() form.cmdSave.PerformClick())
+        Ui.Choose("Save Project", "/proc/project.doc")
+        Assert.Contains("/proc/project.doc", Ui.Answer("", "OK"))
+        Ui.Finish(pending)
         Ui.Run(Sub() form.txt1.Text = "")
         pending = Ui.Begin(Sub() form.cmdSave.PerformClick())
         Assert.Equal("There is nothing to Save", Ui.Answer("Empty", "OK"))
