@@ -303,21 +303,21 @@ ErrHandler:
     End Sub
 
     Private Sub readWord(ByVal filePath As Object)
-        Dim docx As Word.Document
-        Dim doc As New Word.ApplicationClass
-        Dim Nothing2 As Object = System.Reflection.Missing.Value
+        Dim doc As Word.Document
+        Dim app As New Word.ApplicationClass
+        Dim missing As Object = System.Reflection.Missing.Value
         ' Missing.Value fills Word's optional Open arguments so that its defaults apply.
-        docx = doc.Documents.Open(filePath, Nothing2, Nothing2, Nothing2, Nothing2, Nothing2, Nothing2, Nothing2, Nothing2, Nothing2, Nothing2, Nothing2)
+        doc = app.Documents.Open(filePath, missing, missing, missing, missing, missing, missing, missing, missing, missing, missing, missing)
         Try
-            docx.ActiveWindow.Selection.WholeStory()
-            docx.ActiveWindow.Selection.Copy()
+            doc.ActiveWindow.Selection.WholeStory()
+            doc.ActiveWindow.Selection.Copy()
 
             Dim IData As IDataObject
             IData = System.Windows.Forms.Clipboard.GetDataObject()
             txt1.Text = ""
             txt1.Text = IData.GetData(DataFormats.Text).ToString
-            docx.Close()
-            doc.Quit()
+            doc.Close()
+            app.Quit()
             ' The copied document text is cleared from the clipboard, together with anything the
             ' user had placed there earlier.
             System.Windows.Forms.Clipboard.Clear()
