@@ -67,8 +67,6 @@ Public Class frmMain
     Private Sub cmdWav_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdWav.Click
         Dim Shell As Object
         Dim SayIt As Boolean = False
-        ' CreateForWrite creates the file or overwrites an existing one.
-        Dim ssfm As SpeechStreamFileMode = SpeechStreamFileMode.SSFMCreateForWrite
         Dim ssFileStream As New SpFileStream
         ' A separate voice is used so that redirecting output to the file leaves vox speaking to
         ' the speakers.
@@ -92,8 +90,9 @@ Public Class frmMain
             If SaveFile.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
                 PathFName = SaveFile.FileName
-                ' The last argument turns off SAPI events on the stream.
-                ssFileStream.Open(SaveFile.FileName, ssfm, False)
+                ' CreateForWrite creates the file or overwrites an existing one. The last argument
+                ' turns off SAPI events on the stream.
+                ssFileStream.Open(SaveFile.FileName, SpeechStreamFileMode.SSFMCreateForWrite, False)
                 wavVoice.AudioOutputStream = ssFileStream
                 ' If no voice is selected, the index is -1, Item fails, and the Catch below
                 ' reports it as a conversion error.
@@ -106,9 +105,8 @@ Public Class frmMain
                 frmWorking.Visible = True
                 wavVoice.Speak(txt1.Text, SpeechVoiceSpeakFlags.SVSFlagsAsync)
                 Application.DoEvents()
-                ' -1 waits with no time limit. The stream may only be closed after this, or the
-                ' file would be cut short.
-                wavVoice.WaitUntilDone(-1)
+                ' The stream may only be closed after this, or the file would be cut short.
+                wavVoice.WaitUntilDone(Threading.Timeout.Infinite)
                 ssFileStream.Close()
                 wavVoice.AudioOutputStream = Nothing
                 frmWorking.Visible = False
@@ -118,7 +116,7 @@ Public Class frmMain
                     Shell = CreateObject("WScript.Shell")
                     ' The path is wrapped in quotes so a path with spaces is passed as one
                     ' argument.
-                    Shell.Run("wmplayer " & Chr(34) & PathFName & Chr(34))
+                    Shell.Run("wmplayer " & ControlChars.Quote & PathFName & ControlChars.Quote)
                     Shell = Nothing
                 End If
             End If
