@@ -14,7 +14,7 @@ Public Class frmMain
         AddHandler trkSpeed.Scroll, AddressOf trkSpeed_Scroll
         AddHandler trkVolume.Scroll, AddressOf trkVolume_Scroll
         AddHandler cmdPause.Click, AddressOf cmdPause_Click
-        AddHandler btnSpeek.Click, AddressOf btnSpeek_Click_1
+        AddHandler btnSpeek.Click, AddressOf btnSpeek_Click
         AddHandler cmdStop.Click, AddressOf cmdStop_Click
         AddHandler cmdResume.Click, AddressOf cmdResume_Click
         AddHandler cboVoxOptions.SelectedIndexChanged, AddressOf cboVoxOptions_SelectedIndexChanged
@@ -433,7 +433,7 @@ ErrHandler:
         txt1.ForeColor = foreColors(intColor - 1)
     End Sub
 
-    Private Sub btnSpeek_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSpeek_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         refreshMe()
         vox.Speak(txt1.Text, SpeechVoiceSpeakFlags.SVSFlagsAsync)
         cmdPause.Enabled = True
